@@ -1,0 +1,4 @@
+Module variablen
+    Public fehler, ausgabe As String
+    Public neu, geladen, aendern As Boolean
+End Module
