@@ -20,7 +20,7 @@ Module Server
         Dim name = data("name"), user = data("user"), pass = data("password"), post = c.Request.HttpMethod = "POST"
         Dim fehler As New List(Of String), html As String
         If c.Request.Url.AbsolutePath = "/admin/" Then
-            html = "<h1>Konten</h1>" & String.Join("<br>", accounts.Keys.Select(AddressOf HtmlEncode))
+            html = "Konten: " & String.Join(", ", accounts.Keys.Select(AddressOf HtmlEncode))
         ElseIf c.Request.Url.AbsolutePath = "/register" Then
             html = Form("Registrieren", "name", "password", "password_confirm")
             If post AndAlso name = "" Then fehler.Add("Bitte einen Namen angeben.")
