@@ -20,7 +20,8 @@ Public Class browser
                 admin_config.ShowDialog()
                 admin.Show()
             End If
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
